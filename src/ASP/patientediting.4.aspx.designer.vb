@@ -6,56 +6,6 @@ Namespace ASP
 Partial Public Class op_patientediting_aspx
     Inherits Global.OP_PatientEditing
 
-    Protected WithEvents txtPtEducation As Global.System.Web.UI.HtmlControls.HtmlInputText
-
-    Protected WithEvents txtSpEducation As Global.System.Web.UI.HtmlControls.HtmlInputText
-
-    Protected WithEvents txtRelativeName As Global.System.Web.UI.HtmlControls.HtmlInputText
-
-    Protected WithEvents cmbRelativeGender As Global.System.Web.UI.WebControls.DropDownList
-
-    Protected WithEvents txtRelativeAge As Global.System.Web.UI.HtmlControls.HtmlInputText
-
-    Protected WithEvents txtRelativePhone As Global.System.Web.UI.HtmlControls.HtmlInputText
-
-    Protected WithEvents txtRelation As Global.System.Web.UI.HtmlControls.HtmlInputText
-
-    Protected WithEvents hidRelation As Global.System.Web.UI.HtmlControls.HtmlInputHidden
-
-    Protected WithEvents txtPrAdd1 As Global.System.Web.UI.HtmlControls.HtmlInputText
-
-    Protected WithEvents chkCopy As Global.System.Web.UI.WebControls.CheckBox
-
-    Protected WithEvents txtPrAdd2 As Global.System.Web.UI.HtmlControls.HtmlInputText
-
-    Protected WithEvents txtPrAdd3 As Global.System.Web.UI.HtmlControls.HtmlInputText
-
-    Protected WithEvents txtPrAdd4 As Global.System.Web.UI.HtmlControls.HtmlInputText
-
-    Protected WithEvents txtPrRegion As Global.System.Web.UI.HtmlControls.HtmlInputText
-
-    Protected WithEvents hidPrRegion As Global.System.Web.UI.HtmlControls.HtmlInputHidden
-
-    Protected WithEvents txtPrPincode As Global.System.Web.UI.HtmlControls.HtmlInputText
-
-    Protected WithEvents txtPrTaluk As Global.System.Web.UI.HtmlControls.HtmlInputText
-
-    Protected WithEvents hidPrTaluk As Global.System.Web.UI.HtmlControls.HtmlInputHidden
-
-    Protected WithEvents txtPrDistrict As Global.System.Web.UI.HtmlControls.HtmlInputText
-
-    Protected WithEvents hidPrDistrict As Global.System.Web.UI.HtmlControls.HtmlInputHidden
-
-    Protected WithEvents lblPrState As Global.System.Web.UI.HtmlControls.HtmlGenericControl
-
-    Protected WithEvents txtPrState As Global.System.Web.UI.HtmlControls.HtmlInputText
-
-    Protected WithEvents hidPrState As Global.System.Web.UI.HtmlControls.HtmlInputHidden
-
-    Protected WithEvents lblPrPhone As Global.System.Web.UI.HtmlControls.HtmlGenericControl
-
-    Protected WithEvents txtPrPhone As Global.System.Web.UI.HtmlControls.HtmlInputText
-
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Function __BuildControltxtPtEducation() As HtmlInputText
         Dim result As HtmlInputText

@@ -1,0 +1,6 @@
+Namespace ASP
+    ''' <summary>The site's application class (ApplicationInstance of the page).</summary>
+    Public Class global_asax
+        Inherits System.Web.HttpApplication
+    End Class
+End Namespace
