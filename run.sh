@@ -9,9 +9,7 @@ set -euo pipefail
 cd "$(dirname "$0")"
 REPO=$(pwd)
 STATE=$REPO/.run
-# The site is served from a path without dots: the photo upload takes the part of the photo's
-# path after its first dot as the file's extension.
-SITE=/tmp/patientediting-site
+SITE=$REPO/src
 WEB_PORT=8080 FCGI_PORT=9000 FTP_PORT=2121
 
 stop() {
@@ -39,7 +37,6 @@ dotnet build src/App.vbproj -c Release -nologo -v:q
 
 stop
 mkdir -p "$STATE" src/PhotoStore
-ln -sfn "$REPO/src" "$SITE"
 
 # The database.
 cluster=$(pg_lsclusters -h | awk 'NR==1 {print $1 " " $2}')

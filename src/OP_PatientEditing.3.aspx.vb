@@ -80,11 +80,11 @@ Partial Public Class OP_PatientEditing
     Private Function FileUploadEIDA(ByVal FtpUserName As String, ByVal FtpPassword As String, ByVal FileName As String, ByVal sFilePath As String, ByVal sFtpPath As String) As Boolean
         Dim sFlName As String
         Try
-            Dim TempFileName As String() = FileName.Split("."c)
+            Dim TempFileName As String() = Path.GetFileName(FileName).Split("."c)
             sFlName = txtFirstName.Value + "_" & DateTime.Now.ToString("ddMMyyyyhhmmss")
             If TempFileName.Length > 1 Then
-                ' Only the part after the first dot is kept as the extension, so "scan.front.jpg"
-                ' gives "front".
+                ' Only the part of the file's name after its first dot is kept as the extension, so
+                ' "scan.front.jpg" gives "front".
                 sFlName = sFlName & "." & TempFileName(1)
             End If
             ' Kept in ViewState so later postbacks can find the uploaded name.
