@@ -54,6 +54,7 @@ setsid /usr/bin/python3 -m pyftpdlib -i 127.0.0.1 -p $FTP_PORT -w -d "$SITE/Phot
 
 # The web host: ASP.NET under Mono's FastCGI server, nginx in front serving the static files.
 cat > "$STATE/nginx.conf" <<CONF
+user root;
 worker_processes 1;
 daemon off;
 pid $STATE/nginx.run;
