@@ -9,7 +9,6 @@ set -euo pipefail
 cd "$(dirname "$0")"
 REPO=$(pwd)
 STATE=$REPO/.run
-SITE=$REPO/src
 WEB_PORT=8080 FCGI_PORT=9000 FTP_PORT=2121
 
 stop() {
@@ -49,7 +48,7 @@ PGPASSWORD=cas PGOPTIONS='-c client_min_messages=warning' \
     psql -h 127.0.0.1 -U cas -d cas -q -v ON_ERROR_STOP=1 -f db/schema.sql -f db/seed.sql
 
 # The photo store's FTP server, over src/PhotoStore (served by nginx at /PhotoStore).
-setsid /usr/bin/python3 -m pyftpdlib -i 127.0.0.1 -p $FTP_PORT -w -d "$SITE/PhotoStore" -u photo -P photo \
+setsid /usr/bin/python3 -m pyftpdlib -i 127.0.0.1 -p $FTP_PORT -w -d "$REPO/src/PhotoStore" -u photo -P photo \
     > "$STATE/ftp.log" 2>&1 < /dev/null & echo $! > "$STATE/ftp.pid"
 
 # The web host: ASP.NET under Mono's FastCGI server, nginx in front serving the static files.
@@ -65,7 +64,7 @@ http {
     include /etc/nginx/mime.types;
     server {
         listen 127.0.0.1:$WEB_PORT;
-        root $SITE;
+        root $REPO/src;
         location ~ ^/(node_modules|Img|PhotoStore|Documents)/ { }
         location / {
             fastcgi_pass 127.0.0.1:$FCGI_PORT;
@@ -76,7 +75,7 @@ http {
     }
 }
 CONF
-MONO_IOMAP=all setsid fastcgi-mono-server4 /applications=/:"$SITE" /socket=tcp:127.0.0.1:$FCGI_PORT \
+MONO_IOMAP=all setsid fastcgi-mono-server4 /applications=/:"$REPO/src" /socket=tcp:127.0.0.1:$FCGI_PORT \
     > "$STATE/fastcgi.log" 2>&1 < /dev/null & echo $! > "$STATE/fastcgi.pid"
 setsid nginx -c "$STATE/nginx.conf" > "$STATE/nginx.log" 2>&1 < /dev/null & echo $! > "$STATE/nginx.pid"
 
