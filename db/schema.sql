@@ -87,5 +87,5 @@ CREATE TABLE app_log (
 
 -- Photos uploaded to the photo store.
 CREATE TABLE patient_photo (
-    php_id serial PRIMARY KEY, ptc_name varchar(35), ptc_filename varchar(200) NOT NULL, us_code varchar(20),
+    php_id serial PRIMARY KEY, pt_no varchar(10) NOT NULL REFERENCES op_patient, ptc_filename varchar(200) NOT NULL, us_code varchar(20),
     phd_date timestamp NOT NULL DEFAULT now());

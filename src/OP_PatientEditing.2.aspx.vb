@@ -422,8 +422,9 @@ Partial Public Class OP_PatientEditing
 
         Catch ex As Exception
             ' The error is logged with the method name and raw URL and is not rethrown. The page
-            ' therefore renders with whatever fields were filled before the failure.
+            ' renders with whatever fields were filled before the failure, and the user is warned.
             _genfun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & HttpContext.Current.Request.RawUrl, ex, "", "")
+            _genfun.RunScript(Me, "ShowError('Warning', 'Cannot load patient details');", True)
         End Try
     End Sub
 

@@ -81,11 +81,13 @@ Partial Public Class OP_PatientEditing
         Dim sFlName As String
         Try
             Dim TempFileName As String() = Path.GetFileName(FileName).Split("."c)
-            sFlName = txtFirstName.Value + "_" & DateTime.Now.ToString("ddMMyyyyhhmmss")
+            ' Each character of the first name that is not a letter, digit or underscore becomes "_",
+            ' so the name stays one file inside the FTP folder.
+            sFlName = System.Text.RegularExpressions.Regex.Replace(txtFirstName.Value, "\W", "_") + "_" & DateTime.Now.ToString("ddMMyyyyhhmmss")
             If TempFileName.Length > 1 Then
-                ' Only the part of the file's name after its first dot is kept as the extension, so
-                ' "scan.front.jpg" gives "front".
-                sFlName = sFlName & "." & TempFileName(1)
+                ' The part of the file's name after its last dot is kept as the extension, so
+                ' "scan.front.jpg" gives "jpg".
+                sFlName = sFlName & "." & TempFileName(TempFileName.Length - 1)
             End If
             ' Kept in ViewState so later postbacks can find the uploaded name.
             ViewState("SaveFileName") = sFlName
@@ -117,12 +119,13 @@ Partial Public Class OP_PatientEditing
             Return True
         Catch e As WebException
             Dim errWebResponse As FtpWebResponse = CType(e.Response, FtpWebResponse)
-            ' 550 is taken to mean the folder already exists. Other errors are logged, yet the
-            ' function still returns True.
-            If errWebResponse.StatusCode = FtpStatusCode.ActionNotTakenFileUnavailable Then
+            ' 550 is taken to mean the folder already exists. Other errors, and no reply at all, are
+            ' logged, yet the function still returns True.
+            If errWebResponse IsNot Nothing AndAlso errWebResponse.StatusCode = FtpStatusCode.ActionNotTakenFileUnavailable Then
+                errWebResponse.Close()
                 Return True
             Else
-                errWebResponse.Close()
+                If errWebResponse IsNot Nothing Then errWebResponse.Close()
                 Dim objGen As New GenFunction
                 objGen.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & e.Message & " Exception Path : " & HttpContext.Current.Request.RawUrl, e, "", "")
             End If
@@ -152,6 +155,7 @@ Partial Public Class OP_PatientEditing
             requestStream.Write(Bytecontent, 0, Bytecontent.Length)
             requestStream.Close()
             Dim ftpResponse As FtpWebResponse = CType(ftpRequest.GetResponse, FtpWebResponse)
+            ftpResponse.Close()
             Return True
         Catch e As WebException
             Dim errWebResponse As FtpWebResponse = CType(e.Response, FtpWebResponse)
@@ -168,6 +172,7 @@ Partial Public Class OP_PatientEditing
             requestFileDelete.Method = WebRequestMethods.Ftp.DeleteFile
             requestFileDelete.Credentials = New NetworkCredential(UserName, Password)
             Dim responseFileDelete As FtpWebResponse = CType((requestFileDelete.GetResponse()), FtpWebResponse)
+            responseFileDelete.Close()
             If responseFileDelete.StatusCode = FtpStatusCode.FileActionOK Then
                 Return True
             Else

@@ -116,9 +116,9 @@ Partial Class OP_PatientEditing
                                 ' Calls coming from MRD use this page's RunScript and ShowErrors.
                                 ' All other callers use ShowError through GenFunction.
                                 If Request("CallFrom") = "MRD" Then
-                                    RunScript("ShowErrors('Warning','Please enter " & drMandatory("Fielddesc") & ".');")
+                                    RunScript("ShowErrors('Warning','Please enter " & HttpUtility.JavaScriptStringEncode(drMandatory("Fielddesc").ToString) & ".');")
                                 Else
-                                    _genfun.RunScript(Me, "ShowError('Warning','Please enter " & drMandatory("Fielddesc") & ".');", False)
+                                    _genfun.RunScript(Me, "ShowError('Warning','Please enter " & HttpUtility.JavaScriptStringEncode(drMandatory("Fielddesc").ToString) & ".');", False)
                                 End If
 
                                 ' data-tab is copied to the hidden field so that the client
@@ -142,7 +142,7 @@ Partial Class OP_PatientEditing
                         If Not strId = "" Then
                             If dtMandatory.Select("MDC_FIELD='" + strId + "'").Count > 0 Then
                                 Dim drMandatory As DataRow = dtMandatory.Select("MDC_FIELD='" + strId + "'").FirstOrDefault()
-                                _genfun.RunScript(Me, "ShowError('Warning','Please select " & drMandatory("Fielddesc") & ".');", False)
+                                _genfun.RunScript(Me, "ShowError('Warning','Please select " & HttpUtility.JavaScriptStringEncode(drMandatory("Fielddesc").ToString) & ".');", False)
                                 hdntabid.Value = txtTemp.Attributes("data-tab")
                                 txtTemp.Focus()
                                 _genfun.RunScript(Me, "Tabsetting();", False)
@@ -160,7 +160,7 @@ Partial Class OP_PatientEditing
                         If Not strId = "" Then
                             If dtMandatory.Select("MDC_FIELD='" + strId + "'").Count > 0 Then
                                 Dim drMandatory As DataRow = dtMandatory.Select("MDC_FIELD='" + strId + "'").FirstOrDefault()
-                                _genfun.RunScript(Me, "ShowError('Warning','Please select " & drMandatory("Fielddesc") & ".');", False)
+                                _genfun.RunScript(Me, "ShowError('Warning','Please select " & HttpUtility.JavaScriptStringEncode(drMandatory("Fielddesc").ToString) & ".');", False)
                                 hdntabid.Value = txtTemp.Attributes("data-tab")
                                 txtTemp.Focus()
                                 _genfun.RunScript(Me, "Tabsetting();", False)
@@ -181,8 +181,11 @@ NextControll:
             Next
             Return msg
         Catch ex As Exception
-            ' On any exception, including a data-manname that is not valid Base64, the result is
-            ' Nothing rather than "True" or "False".
+            ' On any exception, including a data-manname that is not valid Base64, the error is
+            ' logged and the result is Nothing rather than "True" or "False". msg is cleared too, so
+            ' a failure inside a nested container is not passed over by the calls above it.
+            msg = Nothing
+            _genfun.AddToLogFile("Method : " & MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & HttpContext.Current.Request.RawUrl, ex, "", "")
             Return Nothing
         End Try
     End Function

@@ -62,13 +62,16 @@ Partial Public Class OP_PatientEditing
             End If
 
             Dim dob As New DateTime()
-            ' The Boolean result of ConvertToDate is not checked here, unlike the passport and
-            ' document dates below. Whatever dob holds after the call is what gets stored.
-            _genfun.ConvertToDate(txtDOB.Value, dob, "dd/MM/yyyy")
+            ' A date of birth that does not parse stops the save like an empty one.
+            If _genfun.ConvertToDate(txtDOB.Value, dob, "dd/MM/yyyy") = False Then
+                _genfun.RunScript(Me, "ShowError('Info', 'Enter date of Birth/Age');", True)
+                txtDOB.Focus()
+                Exit Sub
+            End If
             patientDto.PtDOB = dob
 
             ' Convert.ToInt32 throws on an empty or non-numeric box. So all three age boxes must
-            ' hold whole numbers, or the save stops in the Catch block with only a log file entry.
+            ' hold whole numbers, or the save stops in the Catch block with a warning.
             patientDto.YearAge = Convert.ToInt32(txtAgeYears.Value)
             patientDto.MonthAge = Convert.ToInt32(txtAgeMonths.Value)
             patientDto.DayAge = Convert.ToInt32(txtAgeDays.Value)
@@ -1028,13 +1031,12 @@ Partial Public Class OP_PatientEditing
             ' passport data for the first time therefore produces no change entries.
             If Not dt Is Nothing Then
                 If dt.Rows.Count > 0 Then
-                    ' The stored nationality is compared with the hidden code field, not with the
-                    ' displayed nationality text.
-                    If dt.Rows(0)("NATIONALITY").ToString.Trim <> hidFNationality.Value Then
+                    ' The stored nationality text is compared with the displayed nationality text.
+                    If dt.Rows(0)("NATIONALITY").ToString.Trim <> txtFNationality.Value.Trim Then
                         Dim PatientEditDetlLog As New patienteditdetllog
                         PatientEditDetlLog.EDC_COLUMN = "CFC_NATIONALTY"
                         PatientEditDetlLog.EDC_VALUEOLD = dt.Rows(0)("NATIONALITY").ToString.Trim
-                        PatientEditDetlLog.EDC_VALUENEW = hidFNationality.Value
+                        PatientEditDetlLog.EDC_VALUENEW = txtFNationality.Value.Trim
                         PatientEditDetlLog.EDC_COLUMNDESC = "Foreigner Nationality"
                         patienteditlog.CformList.Add(PatientEditDetlLog)
                     End If
@@ -1141,11 +1143,12 @@ Partial Public Class OP_PatientEditing
 
                     If IsDBNull(dt.Rows(0)("EDITDATE")) Then
                     Else
-                        If txtDocExpDate.Value.Trim <> _genfun.GetDateString(CDate(dt.Rows(0)("EDITDATE")), "dd/MM/yyyy") Then
+                        ' This save sets the edit date to today.
+                        If _genfun.GetDateString(Date.Today, "dd/MM/yyyy") <> _genfun.GetDateString(CDate(dt.Rows(0)("EDITDATE")), "dd/MM/yyyy") Then
                             Dim PatientEditDetlLog As New patienteditdetllog
                             PatientEditDetlLog.EDC_COLUMN = "CFD_EDDATE"
                             PatientEditDetlLog.EDC_VALUEOLD = dt.Rows(0)("EDITDATE").ToString.Trim
-                            PatientEditDetlLog.EDC_VALUENEW = txtDocExpDate.Value.Trim
+                            PatientEditDetlLog.EDC_VALUENEW = _genfun.GetDateString(Date.Today, "dd/MM/yyyy")
                             PatientEditDetlLog.EDC_COLUMNDESC = "Document Edit Date"
                             patienteditlog.CformList.Add(PatientEditDetlLog)
                         End If
@@ -1177,7 +1180,7 @@ Partial Public Class OP_PatientEditing
                 ' resolves outside the parent folder. In that case the photo update and the image
                 ' source change are skipped with no message, and the save continues.
                 If IsWithinFolder(Server.MapPath(".."), path) AndAlso FileUploadEIDA(ftpuserName, ftppassword, path, remotePath, filepath) = True Then
-                    If objbll.UpdatePatientPhoto(txtFirstName.Value, ViewState("SaveFileName"), Session("UserCode")) = True Then
+                    If objbll.UpdatePatientPhoto(txtPatientID.Value, ViewState("SaveFileName"), Session("UserCode")) = True Then
                         ' The image source changes only after both the upload and the database
                         ' photo update report success.
                         imgPhoto.Src = hosSettingsDto.WebImagePath + "/PatientPhoto/" & ViewState("SaveFileName")
@@ -1223,10 +1226,11 @@ Partial Public Class OP_PatientEditing
             End If
 
         Catch exp As Exception
-            ' Exceptions are only written to the log file, and the user sees no message. Parse
+            ' Exceptions are written to the log file and the user is told the save failed. Parse
             ' failures, a missing settings row and a short image path all end up here.
             _genfun.AddToLogFile("Method : " & MethodBase.GetCurrentMethod().Name & " , Exception: " & exp.Message & " Exception Path : " + System.Web.HttpContext.Current.Request.RawUrl,
                                  exp, "", "")
+            _genfun.RunScript(Me, "ShowError('Warning', 'Cannot update patient details');", True)
         End Try
     End Sub
 

@@ -37,14 +37,16 @@ Public Class CardTests
         Dim site As TestSite = TestSite.SignedIn()
         Dim html As String = InsertCard(site, "IND")
         Dim photo As String = "../Documents/Temp/EID_" & TestSite.Value(html, "hidEIDsessionid") & ".png"
-        html = site.PostBack(TestSite.Page & "P0001", html, "btnSave", "txtFirstName", "JOHN", "hidEIDAimgpath", photo)
+        ' The first name's "/" stays out of the photo's path on the FTP server.
+        html = site.PostBack(TestSite.Page & "P0001", html, "btnSave", "txtFirstName", "JOHN/PAUL", "hidEIDAimgpath", photo)
         Assert.Contains("Patient information saved successfully", html)
 
         Dim stored As String = TestSite.Rows("SELECT ptc_patientimagename FROM op_patient WHERE pt_no = 'P0001'").Single()
-        Assert.Matches("^JOHN_\d{14}\.png$", stored)
+        Assert.Matches("^JOHN_PAUL_\d{14}\.png$", stored)
         Assert.True(File.Exists(Path.Combine(TestSite.SiteFolder, "PhotoStore", "PatientPhoto", stored)))
         Assert.False(File.Exists(Path.Combine(TestSite.SiteFolder, photo.Substring(3))))
-        Assert.Equal({stored}, TestSite.Rows("SELECT ptc_filename FROM patient_photo"))
+        Assert.Equal({"P0001 " & stored}, TestSite.Rows("SELECT pt_no || ' ' || ptc_filename FROM patient_photo"))
+        Assert.Equal("http://127.0.0.1:8080/PhotoStore/PatientPhoto/" & stored, TestSite.Attribute(TestSite.Tag(html, "imgPhoto"), "src"))
         Dim reopened As String = site.GetHtml(TestSite.Page & "P0001")
         Assert.Equal("http://127.0.0.1:8080/PhotoStore\PatientPhoto\" & stored, TestSite.Attribute(TestSite.Tag(reopened, "imgPhoto"), "src"))
     End Sub

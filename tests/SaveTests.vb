@@ -27,15 +27,14 @@ Public Class SaveTests
         Assert.Contains("ShowErrors('Info', 'Patient information saved successfully');", html)
         Assert.Equal({"PRIYANKA"}, TestSite.Rows("SELECT ptc_firstname FROM op_patient WHERE pt_no = 'P0002'"))
         Assert.Equal({"K7654321 "}, TestSite.Rows("SELECT passno || ' ' || coalesce(passportexpiry::text, '') FROM patient_passport WHERE pt_no = 'P0002'"))
-        ' The passport's nationality is compared with its (empty) code and its edit date with the
-        ' document's expiry, so those two are logged on every save of a foreigner.
-        Assert.Equal({"C CFC_NATIONALTY", "C CFC_PASSPORTNO", "C CFD_EDDATE", "C CFD_PASSPORTEXPIRY", "P FIRSTNAME"},
-                     TestSite.Rows("SELECT edc_list || ' ' || edc_column FROM patient_edit_log_detail ORDER BY 1"))
+        ' The passport's nationality is unchanged; its edit date becomes today.
+        Assert.Equal({"C CFC_PASSPORTNO K7654321", "C CFD_EDDATE " & Date.Today.ToString("dd/MM/yyyy", Globalization.CultureInfo.InvariantCulture), "C CFD_PASSPORTEXPIRY ", "P FIRSTNAME PRIYANKA"},
+                     TestSite.Rows("SELECT edc_list || ' ' || edc_column || ' ' || edc_valuenew FROM patient_edit_log_detail ORDER BY 1"))
         Assert.Equal({"P0002"}, TestSite.Rows("SELECT pt_no FROM app_log"))
     End Sub
 
     <Fact>
-    Public Sub ASaveTheDatabaseRefusesWritesNothing()
+    Public Sub AFailedSaveWarnsAndWritesNothing()
         TestSite.ResetDatabase()
         Dim site As TestSite = TestSite.SignedIn()
         ' The issued place holds 40 characters: the passport's part of the save fails.
@@ -43,6 +42,9 @@ Public Class SaveTests
                                            "txtFirstName", "PRIYANKA", "txtIssuedPlace", New String("X"c, 60))
         Assert.Contains("ShowError('Warning', 'Cannot update patient details');", html)
         Assert.Equal({"PRIYA"}, TestSite.Rows("SELECT ptc_firstname FROM op_patient WHERE pt_no = 'P0002'"))
+        ' An empty age box stops the save with the same warning.
+        html = site.PostBack(TestSite.Page & "P0002", site.GetHtml(TestSite.Page & "P0002"), "btnSave", "txtAgeYears", "")
+        Assert.Contains("ShowError('Warning', 'Cannot update patient details');", html)
         Assert.True(NothingWritten())
     End Sub
 
@@ -60,13 +62,14 @@ Public Class SaveTests
     End Sub
 
     <Fact>
-    Public Sub NoFirstNameGenderOrDobStopsTheSave()
+    Public Sub NoFirstNameGenderOrValidDobStopsTheSave()
         TestSite.ResetDatabase()
         Dim site As TestSite = TestSite.SignedIn()
         Dim form As String = site.GetHtml(TestSite.Page & "P0001")
         Assert.Contains("ShowError('Info', 'Enter first name');", site.PostBack(TestSite.Page & "P0001", form, "btnSave", "txtFirstName", ""))
         Assert.Contains("ShowError('Info', 'Select Gender');", site.PostBack(TestSite.Page & "P0001", form, "btnSave", "cmbGender", ""))
         Assert.Contains("ShowError('Info', 'Enter date of Birth/Age');", site.PostBack(TestSite.Page & "P0001", form, "btnSave", "txtDOB", ""))
+        Assert.Contains("ShowError('Info', 'Enter date of Birth/Age');", site.PostBack(TestSite.Page & "P0001", form, "btnSave", "txtDOB", "31/02/1990"))
         Assert.True(NothingWritten())
     End Sub
 

@@ -220,7 +220,7 @@ Namespace ASP
             CType(input, IAttributeAccessor).SetAttribute("autocomplete", "off")
             input.MaxLength = 30
             CType(input, IAttributeAccessor).SetAttribute("class", "NewText")
-            CType(input, IAttributeAccessor).SetAttribute("data-manname", "Ptn_Annincome")
+            CType(input, IAttributeAccessor).SetAttribute("data-manname", "Rl_Code")
             CType(input, IAttributeAccessor).SetAttribute("data-tab", "second")
             Return input
         End Function

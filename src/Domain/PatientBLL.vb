@@ -6,10 +6,10 @@ Namespace Cylaza.Mediware.CAS.Domain
                                        DataAccess.Param("ptno", ptNo))
         End Function
 
-        ''' <summary>Records a photo uploaded to the photo store; True when written.</summary>
-        Public Function UpdatePatientPhoto(ByVal name As String, ByVal fileName As String, ByVal userCode As String) As Boolean
-            Return DataAccess.Execute("INSERT INTO patient_photo (ptc_name, ptc_filename, us_code) VALUES (@name, @file, @user)",
-                                      DataAccess.Param("name", name), DataAccess.Param("file", fileName), DataAccess.Param("user", userCode)) = 1
+        ''' <summary>Records a photo of the patient uploaded to the photo store; True when written.</summary>
+        Public Function UpdatePatientPhoto(ByVal ptNo As String, ByVal fileName As String, ByVal userCode As String) As Boolean
+            Return DataAccess.Execute("INSERT INTO patient_photo (pt_no, ptc_filename, us_code) VALUES (@ptno, @file, @user)",
+                                      DataAccess.Param("ptno", ptNo), DataAccess.Param("file", fileName), DataAccess.Param("user", userCode)) = 1
         End Function
     End Class
 End Namespace
