@@ -49,16 +49,13 @@ Partial Public Class OP_PatientEditing
 
     Protected Sub btSex_ServerClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles btSex.ServerClick
         Dim dt As New DataTable()
-        Dim gender As String = ""
         Try
             dt = _registrationBLL.GetSalutationForRegistration(cmbtitle.SelectedValue)
             ' If the title has no salutation row, Rows(0) throws. The error is logged and the
             ' gender is left as it was.
-            gender = dt.Rows(0)("SAC_SEX").ToString
-            cmbGender.SelectedValue = gender
+            cmbGender.SelectedValue = dt.Rows(0)("SAC_SEX").ToString
         Catch ex As Exception
-            Dim objGen As New GenFunction
-            objGen.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & HttpContext.Current.Request.RawUrl, ex, "", "")
+            _genfun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & HttpContext.Current.Request.RawUrl, ex, "", "")
         End Try
 
     End Sub
@@ -66,13 +63,12 @@ Partial Public Class OP_PatientEditing
     Protected Sub btEIDAimg_ServerClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles btEIDAimg.ServerClick
         imgPhoto.Src = hidEIDAimgpath.Value
         Dim dsCode As New DataTable()
-        Dim objReg As New RegistrationBLL
         If txtNationality.Value <> "" Then
-            dsCode = objReg.GetNationalityDetailsForEIDA(txtNationality.Value)
+            dsCode = _registrationBLL.GetNationalityDetailsForEIDA(txtNationality.Value)
             If dsCode.Rows.Count > 0 Then
                 ' DBNull columns become "" so the field is never set to the text of a null.
-                txtNationality.Value = CType(IIf(IsDBNull(dsCode.Rows(0)("Ncc_Nation")), "", dsCode.Rows(0)("Ncc_Nation").ToString), String)
-                hidNationality.Value = CType(IIf(IsDBNull(dsCode.Rows(0)("Nc_Code")), "", dsCode.Rows(0)("Nc_Code").ToString), String)
+                txtNationality.Value = IIf(IsDBNull(dsCode.Rows(0)("Ncc_Nation")), "", dsCode.Rows(0)("Ncc_Nation").ToString)
+                hidNationality.Value = IIf(IsDBNull(dsCode.Rows(0)("Nc_Code")), "", dsCode.Rows(0)("Nc_Code").ToString)
             End If
         End If
 
@@ -98,8 +94,7 @@ Partial Public Class OP_PatientEditing
             ' upload error skips this and returns False.
             File.Delete(FileName)
         Catch ex As Exception
-            Dim objGen As New GenFunction
-            objGen.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & HttpContext.Current.Request.RawUrl, ex, "", "")
+            _genfun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & HttpContext.Current.Request.RawUrl, ex, "", "")
             Return False
         End Try
         Return True
@@ -126,8 +121,7 @@ Partial Public Class OP_PatientEditing
                 Return True
             Else
                 If errWebResponse IsNot Nothing Then errWebResponse.Close()
-                Dim objGen As New GenFunction
-                objGen.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & e.Message & " Exception Path : " & HttpContext.Current.Request.RawUrl, e, "", "")
+                _genfun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & e.Message & " Exception Path : " & HttpContext.Current.Request.RawUrl, e, "", "")
             End If
         End Try
         Return True
@@ -158,9 +152,7 @@ Partial Public Class OP_PatientEditing
             ftpResponse.Close()
             Return True
         Catch e As WebException
-            Dim errWebResponse As FtpWebResponse = CType(e.Response, FtpWebResponse)
-            Dim objGen As New GenFunction
-            objGen.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & e.Message & " Exception Path : " & HttpContext.Current.Request.RawUrl, e, "", "")
+            _genfun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & e.Message & " Exception Path : " & HttpContext.Current.Request.RawUrl, e, "", "")
             ' Rethrown after logging so the caller's handler reports False.
             Throw
         End Try
@@ -171,7 +163,7 @@ Partial Public Class OP_PatientEditing
             Dim requestFileDelete As FtpWebRequest = CType(WebRequest.Create(ftpUrl + "/" & FileName), FtpWebRequest)
             requestFileDelete.Method = WebRequestMethods.Ftp.DeleteFile
             requestFileDelete.Credentials = New NetworkCredential(UserName, Password)
-            Dim responseFileDelete As FtpWebResponse = CType((requestFileDelete.GetResponse()), FtpWebResponse)
+            Dim responseFileDelete As FtpWebResponse = CType(requestFileDelete.GetResponse(), FtpWebResponse)
             responseFileDelete.Close()
             If responseFileDelete.StatusCode = FtpStatusCode.FileActionOK Then
                 Return True

@@ -153,7 +153,7 @@ Partial Public Class OP_PatientEditing
                 cmbCOR.Value = ""
 
                 Dim tblsetting As DataTable
-                tblsetting = New RegistrationBLL().GetPatientRegistrationDetails()
+                tblsetting = _registrationBLL.GetPatientRegistrationDetails()
 
                 ' With no settings row hidAutoDOB stays empty. That counts as not "N", so a
                 ' missing DOB is then worked out on the client.

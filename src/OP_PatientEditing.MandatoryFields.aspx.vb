@@ -29,15 +29,13 @@ Partial Class OP_PatientEditing
     Public Function EncodeData(ByVal sData As String) As String
         ' Characters outside ASCII cannot be encoded and become "?".
         Dim btData() As Byte = System.Text.Encoding.ASCII.GetBytes(sData)
-        Dim strBase64 As String = Convert.ToBase64String(btData)
-        Return strBase64
+        Return Convert.ToBase64String(btData)
     End Function
     Private Sub Reset_Control(ByVal control As Control)
         Try
             For Each ctrl As Control In control.Controls
                 If TypeOf ctrl Is System.Web.UI.HtmlControls.HtmlInputText Then
                     Dim txtTemp As HtmlInputText = CType(ctrl, HtmlInputText)
-                    Dim txtId As String = txtTemp.ID
                     Dim strId As String = txtTemp.Attributes("data-manname")
                     If Not strId = "" Then
                         ' A field counts as required when its key matches an MDC_FIELD row in
@@ -102,7 +100,6 @@ Partial Class OP_PatientEditing
 
                         End If
                     End If
-                    Dim txtId As String = txtTemp.ID
                     Dim strId As String
                     ' msg acts as a flag: only while it is "True" is an empty field reported, so
                     ' only the first empty required field in tree order gets the warning, tab

@@ -25,7 +25,6 @@ Partial Public Class OP_PatientEditing
             If Check_Control(UpdatePanel2, vcheck) <> "True" Then
                 Exit Sub
             End If
-            Dim objRegistrationBLL As New RegistrationBLL()
             Dim patientDto As New PatientDto()
             Dim patienteditlog As New patienteditlog()
             Dim _PatientBLL As New PatientBLL()
@@ -127,8 +126,7 @@ Partial Public Class OP_PatientEditing
             If txtNationality.Value <> "" Then
                 patientDto.PtNationality = txtNationality.Value
             Else
-                Dim _RegistBLL As New RegistrationBLL()
-                Dim dtopc As DataTable = _RegistBLL.GetPatientRegistrationDetails()
+                Dim dtopc As DataTable = _registrationBLL.GetPatientRegistrationDetails()
                 patientDto.PtNationality = dtopc.Rows(0)("OPC_NATION").ToString
             End If
 
@@ -136,9 +134,8 @@ Partial Public Class OP_PatientEditing
             ' chosen above. A code already present in the hidden field is kept as it is, even if
             ' the nationality text was edited. If the lookup finds no row, the code stays empty.
             If hidNationality.Value = "" Then
-                Dim objsetBll As New SettingsBLL
                 ' _dt is a page-level field, so this overwrites whatever the page last put in it.
-                _dt = objsetBll.GetNationality(patientDto.PtNationality, "T", "")
+                _dt = _settingsBLL.GetNationality(patientDto.PtNationality, "T", "")
                 If _dt.Rows.Count > 0 Then
                     hidNationality.Value = _dt.Rows(0)("Nc_Code").ToString
                 End If
@@ -1163,7 +1160,6 @@ Partial Public Class OP_PatientEditing
             ' An empty hidden path means no new photo was posted on this request, so the FTP
             ' upload is skipped.
             If hidEIDAimgpath.Value <> "" Then
-                Dim objbll As New PatientBLL
                 Dim ftpuserName, ftppassword, remotePath, path, filepath As String
                 ftpuserName = hosSettingsDto.FtpUserName
                 ftppassword = hosSettingsDto.FtpPassword
@@ -1180,7 +1176,7 @@ Partial Public Class OP_PatientEditing
                 ' resolves outside the parent folder. In that case the photo update and the image
                 ' source change are skipped with no message, and the save continues.
                 If IsWithinFolder(Server.MapPath(".."), path) AndAlso FileUploadEIDA(ftpuserName, ftppassword, path, remotePath, filepath) = True Then
-                    If objbll.UpdatePatientPhoto(txtPatientID.Value, ViewState("SaveFileName"), Session("UserCode")) = True Then
+                    If _PatientBLL.UpdatePatientPhoto(txtPatientID.Value, ViewState("SaveFileName"), Session("UserCode")) = True Then
                         ' The image source changes only after both the upload and the database
                         ' photo update report success.
                         imgPhoto.Src = hosSettingsDto.WebImagePath + "/PatientPhoto/" & ViewState("SaveFileName")
@@ -1207,9 +1203,7 @@ Partial Public Class OP_PatientEditing
             ' This one call saves the patient fields, the detail change list, the passport change
             ' list and the application log entry together. Everything built above only reaches the
             ' database here. Any exception thrown earlier means none of it is written.
-            Dim editPatientSuccess As Boolean = objRegistrationBLL.Editpatient(patientDto, patienteditlog, appLogginDto)
-
-            If editPatientSuccess = True Then
+            If _registrationBLL.Editpatient(patientDto, patienteditlog, appLogginDto) = True Then
                 ' With from=PHBill the page is hosted in another dialog, so it calls ShowErrors
                 ' and closes #Addpolicyop through window. Otherwise it closes #CallingPageDiv1 in
                 ' the parent window.
