@@ -76,14 +76,14 @@ Partial Public Class OP_PatientEditing
     Private Function FileUploadEIDA(ByVal FtpUserName As String, ByVal FtpPassword As String, ByVal FileName As String, ByVal sFilePath As String, ByVal sFtpPath As String) As Boolean
         Dim sFlName As String
         Try
-            Dim TempFileName As String() = Path.GetFileName(FileName).Split("."c)
+            Dim nameParts As String() = Path.GetFileName(FileName).Split("."c)
             ' Each character of the first name that is not a letter, digit or underscore becomes "_",
             ' so the name stays one file inside the FTP folder.
             sFlName = System.Text.RegularExpressions.Regex.Replace(txtFirstName.Value, "\W", "_") + "_" & DateTime.Now.ToString("ddMMyyyyhhmmss")
-            If TempFileName.Length > 1 Then
+            If nameParts.Length > 1 Then
                 ' The part of the file's name after its last dot is kept as the extension, so
                 ' "scan.front.jpg" gives "jpg".
-                sFlName = sFlName & "." & TempFileName(TempFileName.Length - 1)
+                sFlName = sFlName & "." & nameParts(nameParts.Length - 1)
             End If
             ' Kept in ViewState so later postbacks can find the uploaded name.
             ViewState("SaveFileName") = sFlName
@@ -102,15 +102,15 @@ Partial Public Class OP_PatientEditing
 
     Private Function FolderCreateEIDA(ByVal ftpPath As String, ByVal userName As String, ByVal pass As String) As Boolean
         Dim request As FtpWebRequest
-        Dim response1 As FtpWebResponse
+        Dim response As FtpWebResponse
 
         Try
             request = CType(WebRequest.Create(ftpPath), FtpWebRequest)
             request.Credentials = New NetworkCredential(userName, pass)
             request.Method = WebRequestMethods.Ftp.MakeDirectory
             request.KeepAlive = False
-            response1 = CType(request.GetResponse, FtpWebResponse)
-            response1.Close()
+            response = CType(request.GetResponse, FtpWebResponse)
+            response.Close()
             Return True
         Catch e As WebException
             Dim errWebResponse As FtpWebResponse = CType(e.Response, FtpWebResponse)

@@ -18,7 +18,7 @@ Partial Public Class OP_PatientEditing
                 Session("PatientPhoto") = Nothing
             End If
 
-            Dim objRegistration As New PatientBLL()
+            Dim _PatientBLL As New PatientBLL()
 
             _genfun.CheckSession()
             ' The mandatory field list is reloaded on every request, not only the first, so
@@ -166,7 +166,7 @@ Partial Public Class OP_PatientEditing
                 ' Without a patient number the passport table stays empty, so the passport section
                 ' below is skipped.
                 If Request("Pt_No") <> "" Then
-                    dtpassport = objRegistration.LoadPassportDetails(Request("Pt_No"))
+                    dtpassport = _PatientBLL.LoadPassportDetails(Request("Pt_No"))
                 End If
 
                 ' With no matching patient only the drop-down lists and layout are filled.
@@ -360,8 +360,8 @@ Partial Public Class OP_PatientEditing
                     txtSpEducation.Value = _dtPatient.Rows(0).Item("Ptc_Spousequalifiation").ToString()
                     txtOffEmpId.Value = _dtPatient.Rows(0).Item("Ptc_Offempid").ToString()
                     ' The hospital settings supply the web image root used for the photo path.
-                    Dim dtown As New HospitalSettingsDto
-                    dtown = _settingsBLL.GetHospitalSettings()
+                    Dim hosSettingsDto As New HospitalSettingsDto
+                    hosSettingsDto = _settingsBLL.GetHospitalSettings()
 
                     ' Only "Y" marks a foreigner. The same test gates the passport details below.
                     If _dtPatient.Rows(0).Item("FOREIGNER").ToString() = "Y" Then
@@ -373,7 +373,7 @@ Partial Public Class OP_PatientEditing
                         ' The path joins WebImagePath, a PatientPhoto folder and the stored file
                         ' name with backslashes. The file name is kept in ViewState so later
                         ' postbacks still know the current photo.
-                        imgPhoto.Src = dtown.WebImagePath & "\PatientPhoto\" & _dtPatient.Rows(0).Item("PatientPhoto")
+                        imgPhoto.Src = hosSettingsDto.WebImagePath & "\PatientPhoto\" & _dtPatient.Rows(0).Item("PatientPhoto")
                         ViewState("SaveFileName") = _dtPatient.Rows(0).Item("PatientPhoto")
                     End If
 

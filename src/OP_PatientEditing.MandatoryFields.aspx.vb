@@ -52,23 +52,23 @@ Partial Class OP_PatientEditing
                     End If
                 ElseIf TypeOf ctrl Is System.Web.UI.HtmlControls.HtmlSelect Then
                     Dim txtTemp As HtmlSelect = CType(ctrl, HtmlSelect)
-                    Dim txtId As String = txtTemp.Attributes("data-manname")
-                    If Not txtId = "" Then
-                        If dtMandatory.Select("MDC_FIELD='" + txtId + "'").Count > 0 Then
+                    Dim strId As String = txtTemp.Attributes("data-manname")
+                    If Not strId = "" Then
+                        If dtMandatory.Select("MDC_FIELD='" + strId + "'").Count > 0 Then
                             txtTemp.Attributes.Add("class", "Mandatoryinpage")
                         End If
-                        Dim btData() As Byte = System.Text.Encoding.ASCII.GetBytes(txtId)
+                        Dim btData() As Byte = System.Text.Encoding.ASCII.GetBytes(strId)
                         Dim strBase64 As String = Convert.ToBase64String(btData)
                         txtTemp.Attributes("data-manname") = strBase64
                     End If
                 ElseIf TypeOf ctrl Is System.Web.UI.WebControls.DropDownList Then
                     Dim txtTemp As DropDownList = CType(ctrl, DropDownList)
-                    Dim txtId As String = txtTemp.Attributes("data-manname")
-                    If Not txtId = "" Then
-                        If dtMandatory.Select("MDC_FIELD='" + txtId + "'").Count > 0 Then
+                    Dim strId As String = txtTemp.Attributes("data-manname")
+                    If Not strId = "" Then
+                        If dtMandatory.Select("MDC_FIELD='" + strId + "'").Count > 0 Then
                             txtTemp.Attributes.Add("class", "Mandatoryinpage")
                         End If
-                        Dim btData() As Byte = System.Text.Encoding.ASCII.GetBytes(txtId)
+                        Dim btData() As Byte = System.Text.Encoding.ASCII.GetBytes(strId)
                         Dim strBase64 As String = Convert.ToBase64String(btData)
                         txtTemp.Attributes("data-manname") = strBase64
                     End If
