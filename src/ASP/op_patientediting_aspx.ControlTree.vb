@@ -318,8 +318,7 @@ Partial Public Class op_patientediting_aspx
 
     <DebuggerNonUserCode()>
     Public Overrides Function GetTypeHashCode() As Integer
-        Dim hashCode As Integer = -1604096360
-        Return hashCode
+        Return -1604096360
     End Function
 
     <DebuggerNonUserCode()>

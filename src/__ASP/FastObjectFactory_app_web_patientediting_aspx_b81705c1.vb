@@ -14,8 +14,7 @@ Friend Class FastObjectFactory_app_web_patientediting_aspx_b81705c1
     ''' Each call builds a new page instance, returned as Object.
     ''' </summary>
     Public Shared Function Create_ASP_op_patientediting_aspx() As Object
-        Dim page As Object = New Global.ASP.op_patientediting_aspx()
-        Return page
+        Return New Global.ASP.op_patientediting_aspx()
     End Function
 End Class
 End Namespace
